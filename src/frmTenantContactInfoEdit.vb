@@ -34,7 +34,7 @@ Public Class frmTenantContactInfoEdit
         ' can match a row.
         With lstTenantFullDescCombo
             .DataSource = sqlDataTable
-            .DisplayMember = bizTenantObj.FieldName(bizTenantObj.FieldEnum.FullDesc)
+            .DisplayMember = bizTenantObj.FieldName(bizTenantObj.FieldEnum.TenantFullDesc)
             .ValueMember = bizTenantObj.FieldName(bizTenantObj.FieldEnum.TenantId)
             .DataBindings.Add("SelectedValue", objContact.PrimaryTableObj, objContact.FieldName(objContact.FieldEnum.TenantId))
         End With
