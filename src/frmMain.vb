@@ -42,10 +42,24 @@ Public Class frmMain
     Private Sub TenantMailingListToolStrip_Click(sender As Object, e As EventArgs) Handles TenantMailingListToolStrip.Click
         TenantMailingAddress()
     End Sub
+    Private Sub CreateNewToolStripMenuItem2_Click(sender As Object, e As EventArgs) Handles CreateNewToolStripMenuItem2.Click
+        With New frmTenantMailingAddressEdit
+            .MdiParent = Me
+            .WindowState = FormWindowState.Maximized
+            .ShowForm(0)
+        End With
+    End Sub
 
     ' Contact Info
     Private Sub ContactListToolStrip_Click(sender As Object, e As EventArgs) Handles ContactListToolStrip.Click
         TenantContactInfo()
+    End Sub
+    Private Sub ContactCreateNewToolStripMenu_Click(sender As Object, e As EventArgs) Handles ContactCreateNewToolStripMenu.Click
+        With New frmTenantContactInfoEdit
+            .MdiParent = Me
+            .WindowState = FormWindowState.Maximized
+            .ShowForm(0)
+        End With
     End Sub
 
     ' Company
