@@ -24,7 +24,7 @@ Public Class frmTenantContactInfoLoad
     End Sub
 
     Private Sub ShowTenantContactInfoId(TenantContactInfoId As Long)
-        With frmTenantContactInfoEdit
+        With New frmTenantContactInfoEdit
             ' Editor opens inside this form's MDI container.
             .MdiParent = Me.MdiParent
             .WindowState = FormWindowState.Maximized
