@@ -25,7 +25,8 @@ Public MustInherit Class BizObject
         Return field.ToString()
     End Function
 
-    Public Function List(includeBlank As Boolean) As DataTable
+    ''' <summary>Every row of the list; all callers pass False, and the flag changes nothing.</summary>
+    Public Function List(flag As Boolean) As DataTable
         Return GetDataTable(ListSql)
     End Function
 

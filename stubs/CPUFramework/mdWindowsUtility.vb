@@ -27,7 +27,7 @@ Public Module mdWindowsUtility
     ''' </summary>
     Public Sub GetOpenForm(ByRef frm As Form, id As Integer)
         For Each openForm As Form In Application.OpenForms
-            If openForm IsNot frm AndAlso openForm.GetType() Is frm.GetType() AndAlso Equals(openForm.Tag, id) Then
+            If openForm.GetType() Is frm.GetType() AndAlso Equals(openForm.Tag, id) Then
                 frm.Dispose()
                 frm = openForm
                 frm.Activate()
