@@ -24,7 +24,7 @@ Public Class frmCPULogin
             Using conn As New SqlConnection(builder.ConnectionString)
                 conn.Open()
             End Using
-        Catch ex As SqlException
+        Catch ex As Exception
             lblMessage.Text = ex.Message
             Return
         End Try
