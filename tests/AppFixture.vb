@@ -12,7 +12,8 @@ Imports System.Threading
 Public Class AppFixture
     Implements IDisposable
 
-    Public Const UserName As String = "sa", Password As String = "Test-Pass1"
+    ' The password holds a Hangul syllable (은), as a user's may.
+    Public Const UserName As String = "sa", Password As String = "Test-Pass1-은"
     Public ReadOnly Server As String
     Public Main As frmMain
     Private ReadOnly sqlServer As Process

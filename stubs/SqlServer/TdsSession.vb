@@ -152,7 +152,7 @@ Public Class TdsSession
         Dim tdsVersion = BitConverter.ToUInt32(message, 4)
         packetSize = Math.Max(512, Math.Min(32767, BitConverter.ToInt32(message, 8)))
         Dim userName = field(40)
-        Dim passwordBytes = Encoding.Unicode.GetBytes(field(44)).Select(Function(b) CByte((((b Xor &HA5) << 4) Or ((b Xor &HA5) >> 4)) And &HFF)).ToArray()
+        Dim passwordBytes = message.Skip(BitConverter.ToUInt16(message, 44)).Take(BitConverter.ToUInt16(message, 46) * 2).Select(Function(b) CByte((((b Xor &HA5) << 4) Or ((b Xor &HA5) >> 4)) And &HFF)).ToArray()
         Dim database = If(field(68) = "", "master", field(68))
         Dim file = DatabaseFile(dataFolder, database)
 
