@@ -60,8 +60,33 @@ Public Class TenantTests
     End Sub
 
     <Fact>
-    Public Sub TenantEdit_SavesThePickedCompanyAndName_ChangesThem_AndDeletesThem()
+    Public Sub TenantEdit_ShowsARefusedSave_SavesThePickedCompanyAndName_ChangesThem_AndDeletesThem()
         app.OnUi(Sub()
+                     ' Nothing picked: SQL Server refuses the row; the running program (its My.Application)
+                     ' shows why and goes on.
+                     Dim running = GarmeNex.My.Application
+                     Dim blank = Opens(Of frmTenantEdit)(AddressOf Main.mnuToolCompanyTenantCreateNew.PerformClick)
+                     Dim shown As Boolean
+                     Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
+                     AddHandler timer.Tick, Sub()
+                                                Dim message = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
+                                                If message Is Nothing Then Return
+                                                timer.Dispose()
+                                                shown = True
+                                                message.Close()
+                                            End Sub
+                     timer.Start()
+                     Try
+                         Click(blank.btnSave)
+                     Catch ex As Exception
+                         ' As WinForms hands on what a click's handler leaves unhandled.
+                         Application.OnThreadException(ex)
+                     End Try
+                     timer.Dispose()
+                     Assert.True(shown)
+                     Assert.Same(blank, Main.ActiveMdiChild)
+                     Assert.True(blank.lstCompanyCombo.Enabled)
+
                      Dim firstCompany = Add(New BizCompany(True), "First Company")
                      Dim secondCompany = Add(New BizCompany(True), "Second Company")
                      Dim tenantName = Add(New BizTenantName(True), "Picked Name")

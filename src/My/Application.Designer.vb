@@ -19,5 +19,14 @@ Namespace My
         Protected Overrides Sub OnCreateMainForm()
             Me.MainForm = Global.GarmeNex.frmMain
         End Sub
+
+        ''' <summary>
+        ''' What a screen leaves unhandled (a Save or Delete that SQL Server refuses) is shown, and
+        ''' the program goes on, as on Windows; Mono would otherwise end the program.
+        ''' </summary>
+        Private Sub MyApplication_UnhandledException(sender As Object, e As Global.Microsoft.VisualBasic.ApplicationServices.UnhandledExceptionEventArgs) Handles Me.UnhandledException
+            Global.System.Windows.Forms.MessageBox.Show(e.Exception.Message)
+            e.ExitApplication = False
+        End Sub
     End Class
 End Namespace
