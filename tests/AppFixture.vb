@@ -71,9 +71,14 @@ Public Class AppFixture
 
     ''' <summary>Runs answer on the login box once it shows.</summary>
     Public Sub AnswerLogin(answer As Action(Of Form))
+        AnswerBox(Function(f) TypeOf f Is CPUFramework.frmCPULogin AndAlso f.Visible, answer)
+    End Sub
+
+    ''' <summary>Runs answer on the first open form that isBox picks, once one shows.</summary>
+    Public Sub AnswerBox(isBox As Func(Of Form, Boolean), answer As Action(Of Form))
         Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
         AddHandler timer.Tick, Sub()
-                                   Dim box = Application.OpenForms.OfType(Of CPUFramework.frmCPULogin)().FirstOrDefault(Function(f) f.Visible)
+                                   Dim box = Application.OpenForms.Cast(Of Form)().FirstOrDefault(isBox)
                                    If box Is Nothing Then Return
                                    timer.Dispose()
                                    answer(box)

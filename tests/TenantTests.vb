@@ -67,22 +67,16 @@ Public Class TenantTests
                      Dim running = GarmeNex.My.Application
                      Dim blank = Opens(Of frmTenantEdit)(AddressOf Main.mnuToolCompanyTenantCreateNew.PerformClick)
                      Dim shown As Boolean
-                     Dim timer As New System.Windows.Forms.Timer With {.Interval = 100}
-                     AddHandler timer.Tick, Sub()
-                                                Dim message = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal)
-                                                If message Is Nothing Then Return
-                                                timer.Dispose()
-                                                shown = True
-                                                message.Close()
-                                            End Sub
-                     timer.Start()
+                     app.AnswerBox(Function(f) f.Modal, Sub(message)
+                                                             shown = True
+                                                             message.Close()
+                                                         End Sub)
                      Try
                          Click(blank.btnSave)
                      Catch ex As Exception
                          ' As WinForms hands on what a click's handler leaves unhandled.
                          Application.OnThreadException(ex)
                      End Try
-                     timer.Dispose()
                      Assert.True(shown)
                      Assert.Same(blank, Main.ActiveMdiChild)
                      Assert.True(blank.lstCompanyCombo.Enabled)
