@@ -17,7 +17,7 @@ Public Class frmTenantNameLoad
     Private Sub gList_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles gList.CellDoubleClick
         ' RowIndex is -1 when a column header is double-clicked.
         Dim TenantNameId As Integer = GetPrimaryKeyValueFromGrid(gList, objTenantName.PrimaryKeyName, e.RowIndex)
-        ShowTenantNameId(CInt(TenantNameId))
+        ShowTenantNameId(TenantNameId)
     End Sub
     Private Sub ShowTenantNameId(TenantNameId As Long)
         With New frmTenantNameEdit
